@@ -248,6 +248,10 @@ err1:
         MessageBox.Show("I am highly thankful to Mr. Sam Carter." + vbCrLf + "Who actually convinced me to start this project.", "Thanks..")
     End Sub
 
+    Private Sub CLRList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CLRList.Click
+        KillEventListBox.Items.Clear()
+    End Sub
+
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
         End
     End Sub
