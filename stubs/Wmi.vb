@@ -38,7 +38,7 @@ Class Win32_Process
     Shared ReadOnly boot As Long = CLng(ReadPairs("/proc/stat", " "c)("btime"))
 
     Public ProcessId, ParentProcessId, ThreadCount, Priority, SessionId, HandleCount As Integer
-    Public Name, Caption, Description, Handle, CSName, OSName, WindowsVersion As String
+    Public Name, Caption, Description, Handle, CSName, OSName, WindowsVersion, CreationDate As String
     Public CreationClassName As String = "Win32_Process"
     Public CSCreationClassName As String = "Win32_ComputerSystem"
     Public OSCreationClassName As String = "Win32_OperatingSystem"
@@ -50,7 +50,7 @@ Class Win32_Process
     Public OtherOperationCount, OtherTransferCount As Long
     ' WMI leaves these Null where it has no value: an unreadable executable, and properties that
     ' Linux does not keep.
-    Public ExecutablePath, CreationDate As Object
+    Public ExecutablePath As Object
     Public InstallDate, Status, MaximumWorkingSetSize, MinimumWorkingSetSize As Object
 
     Sub New(ByVal pid As Integer)
