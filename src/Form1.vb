@@ -14,7 +14,8 @@ Public Class Form1
         ' The list stays disabled while the worker rebuilds the rows and is enabled again when the
         ' worker completes.
         ProList.Enabled = False
-        BackgroundWorker1.RunWorkerAsync()
+        ' A click while the worker is still busy leaves the running refresh to finish.
+        If Not BackgroundWorker1.IsBusy Then BackgroundWorker1.RunWorkerAsync()
     End Sub
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -372,5 +373,6 @@ err1:
 
         ToolStripProgressBar1.Visible = False
         ToolStripStatusLabel2.Visible = False
+        If e.Error IsNot Nothing Then MsgBox(e.Error.Message, MsgBoxStyle.OkOnly, "Error.")
     End Sub
 End Class

@@ -15,6 +15,11 @@ Public Class JobTests
     Public Sub RefreshList_ListsAStartedProcessSortedWithParentAndIcon()
         Dim p As Process = StartCopy("listed")
         Try
+            ' A second click while the worker is still busy leaves that refresh to finish.
+            Assert.Equal(0, Act(Sub()
+                                    form.Refresh_List.PerformClick()
+                                    form.Refresh_List.PerformClick()
+                                End Sub))
             RefreshList()
             Dim row As ListViewItem = RowOf(p.Id)
             Assert.NotNull(row)
