@@ -35,7 +35,7 @@ Public Class Form1
         On Error GoTo err1
         If ProList.SelectedItems.Count > 0 Then
 
-            Dim P_ID As String = ProList.Items(ProList.SelectedIndices(0)).SubItems(1).Text.ToString
+            Dim P_ID As String = ProList.Items(ProList.SelectedIndices(0)).SubItems(1).Text
             Dim P_Path As String = Pro_detail.PathByID(P_ID)
 
             If CheckBox1.Checked Then
@@ -85,11 +85,11 @@ err1:
 
             If ProList.SelectedItems.Count > 0 Then
 
-                Dim P_ID As String = ProList.Items(ProList.SelectedIndices(0)).SubItems(1).Text.ToString
+                Dim P_ID As String = ProList.Items(ProList.SelectedIndices(0)).SubItems(1).Text
 
                 Dim P_Path As String
                 Try
-                    P_Path = ProList.Items(ProList.SelectedIndices(0)).SubItems(2).Text.ToString
+                    P_Path = ProList.Items(ProList.SelectedIndices(0)).SubItems(2).Text
 
                     ' Paths that do not exist on disk become Nothing, which sends them into the
                     ' "Path Not Found" branch.
@@ -172,7 +172,6 @@ err1:
         Else
             Dim result_list As New ArrayList
 
-            result_list.Clear()
             Dim index_list As New ArrayList
 
             Try
@@ -181,7 +180,7 @@ err1:
 
                     ' Each kill returns a list of result lines, which are appended to the
                     ' termination log below.
-                    result_list.AddRange(KillProcessClass.killProcessById(CInt(ProList.Items.Item(index_).SubItems(1).Text.ToString()), CheckBox1.Checked))
+                    result_list.AddRange(KillProcessClass.killProcessById(CInt(ProList.Items.Item(index_).SubItems(1).Text), CheckBox1.Checked))
 
                     ' The index is recorded only after the kill call returns, so a failing row and
                     ' every row after it stay in the list.
@@ -202,7 +201,7 @@ err1:
             Next
 
             For Each result As String In result_list
-                KillEventListBox.Items.Add(result.ToString)
+                KillEventListBox.Items.Add(result)
 
             Next
             ' Selecting the last entry scrolls the log to the newest result; with an empty log the
