@@ -209,7 +209,7 @@ err1:
             KillEventListBox.SelectedIndex = KillEventListBox.Items.Count - 1
             If ShowDetail.Checked Then
 
-                TabControl1.SelectTab(1)
+                TabControl1.SelectTab(TabPage2)
                 KillEventListBox.Focus()
             End If
 
@@ -271,10 +271,9 @@ err1:
 
             listViewItem = New ListViewItem
 
-            ' Kernel and user times come from Win32_Process in 100-nanosecond units, so dividing
-            ' by 10,000,000 gives seconds: 20,000,000 + 5,000,000 = 25,000,000, which shows as
-            ' 2.5.
-            Dim proc_time As Single = (CSng(objItem.KernelModeTime) + CSng(objItem.UserModeTime)) / 10000000
+            ' Kernel and user times come from Win32_Process in 100-nanosecond units (ticks), so
+            ' dividing by the ticks in a second gives seconds.
+            Dim proc_time As Single = (CSng(objItem.KernelModeTime) + CSng(objItem.UserModeTime)) / TimeSpan.TicksPerSecond
 
             listViewItem.Text = objItem.Name
             With listViewItem.SubItems
